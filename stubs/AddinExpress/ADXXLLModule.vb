@@ -64,11 +64,12 @@ Namespace AddinExpress.MSO
             Select Case func
                 Case ADXExcelWorksheetFunction.Binom_Inv
                     ' BINOM.INV(trials, p, alpha): the smallest k whose binomial CDF reaches alpha.
+                    Dim n As Integer = CInt(a(0))
                     Dim lo As Integer = 0
-                    Dim hi As Integer = CInt(a(0))
+                    Dim hi As Integer = n
                     Do While lo < hi
                         Dim k As Integer = (lo + hi) \ 2
-                        If Binomial.CDF(a(1), CInt(a(0)), k) >= a(2) Then hi = k Else lo = k + 1
+                        If Binomial.CDF(a(1), n, k) >= a(2) Then hi = k Else lo = k + 1
                     Loop
                     Return CDbl(lo)
                 Case ADXExcelWorksheetFunction.NormInv
