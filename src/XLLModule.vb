@@ -149,10 +149,11 @@ Public Class XLLModule
                     ' This walks the running total until it passes r. For probs {0.2, 0.5,
                     ' 0.3} and r = 0.6, the totals are 0.2 and then 0.7, so values(1) is
                     ' returned. An entry with probability 0 can never be the first to pass r,
-                    ' so it is never returned.
+                    ' so it is never returned, unless it is last and rounding leaves r above
+                    ' the total: the walk stops at the last entry.
                     total = probs(0)
                     i = 0
-                    Do Until total > r
+                    Do Until total > r Or i = UBound(probs, 1)
                         i = i + 1
                         total = total + probs(i)
                     Loop

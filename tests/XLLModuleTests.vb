@@ -56,6 +56,7 @@ Public Class XLLModuleTests
         Dim probs = {0.2, 0.5, 0.3}
         Assert.Equal(2.0, XLLContainer.Discrete_(values, probs, 0.6))
         Assert.Equal(1.0, XLLContainer.Discrete_(values, probs, 0.1))
+        Assert.Equal(3.0, XLLContainer.Discrete_(values, {0.2, 0.5, 0.29999999999}, 0.999999999995))
         Assert.Contains(CDbl(XLLContainer.Discrete_(values, probs)), values)
         Assert.Equal(Num, XLLContainer.Discrete_({1.0, 2.0}, probs, 0.6))
         Assert.Equal(Num, XLLContainer.Discrete_(values, {0.2, 0.5, 0.2}, 0.6))
